@@ -1,0 +1,150 @@
+// Stand-in for SQL Server and its client (System.Data.SqlClient): the members the project calls,
+// handing on to PostgreSQL through Npgsql. Only the T-SQL that the program's own SQL uses is
+// translated (see TSql.Translate).
+using System.Collections.Generic;
+using System.Globalization;
+using System.Text.RegularExpressions;
+using Npgsql;
+
+namespace System.Data.SqlClient
+{
+    public sealed class SqlConnection : IDisposable
+    {
+        internal NpgsqlConnection Inner = new NpgsqlConnection();
+
+        public string ConnectionString { get; set; } = "";
+
+        public void Open()
+        {
+            // Dates are written in the program's culture, so the server reads them in its day/month order.
+            var builder = new NpgsqlConnectionStringBuilder(ConnectionString) { Options = "-c DateStyle=ISO," + TSql.DateOrder() };
+            Inner.ConnectionString = builder.ConnectionString;
+            Inner.Open();
+        }
+
+        public void Close() => Inner.Close();
+
+        public void Dispose() => Inner.Dispose();
+    }
+
+    public sealed class SqlParameter
+    {
+        public SqlParameter(string parameterName, object value)
+        {
+            ParameterName = parameterName;
+            Value = value;
+        }
+
+        public string ParameterName { get; set; }
+        public object Value { get; set; }
+    }
+
+    public sealed class SqlParameterCollection
+    {
+        private readonly NpgsqlParameterCollection _inner;
+
+        internal SqlParameterCollection(NpgsqlParameterCollection inner) => _inner = inner;
+
+        public void AddRange(SqlParameter[] values)
+        {
+            foreach (var p in values)
+                _inner.Add(new NpgsqlParameter(p.ParameterName, p.Value ?? DBNull.Value));
+        }
+    }
+
+    public sealed class SqlCommand : IDisposable
+    {
+        internal readonly NpgsqlCommand Inner;
+
+        public SqlCommand(string cmdText, SqlConnection connection)
+        {
+            Inner = new NpgsqlCommand(TSql.Translate(cmdText, connection.Inner), connection.Inner);
+            Parameters = new SqlParameterCollection(Inner.Parameters);
+        }
+
+        public SqlParameterCollection Parameters { get; }
+
+        public int ExecuteNonQuery() => Inner.ExecuteNonQuery();
+
+        public object ExecuteScalar() => Inner.ExecuteScalar();
+
+        public SqlDataReader ExecuteReader(CommandBehavior behavior) => new SqlDataReader(Inner.ExecuteReader(behavior));
+
+        public void Dispose() => Inner.Dispose();
+    }
+
+    public sealed class SqlDataReader : IDisposable
+    {
+        private readonly NpgsqlDataReader _inner;
+
+        internal SqlDataReader(NpgsqlDataReader inner) => _inner = inner;
+
+        public bool Read() => _inner.Read();
+        public int GetInt32(int i) => _inner.GetInt32(i);
+        public string GetString(int i) => _inner.GetString(i);
+        public void Close() => _inner.Close();
+        public void Dispose() => _inner.Dispose();
+    }
+
+    public sealed class SqlDataAdapter
+    {
+        public SqlDataAdapter() { }
+
+        public SqlDataAdapter(string selectCommandText, SqlConnection selectConnection)
+        {
+            SelectCommand = new SqlCommand(selectCommandText, selectConnection);
+        }
+
+        public SqlCommand SelectCommand { get; set; }
+
+        public int Fill(DataSet dataSet)
+        {
+            using var adapter = new NpgsqlDataAdapter(SelectCommand.Inner);
+            return adapter.Fill(dataSet);
+        }
+    }
+
+    /// <summary>The few T-SQL forms of the program's own SQL that PostgreSQL reads otherwise.</summary>
+    internal static class TSql
+    {
+        private static readonly Dictionary<string, HashSet<string>> DateColumns = new();
+
+        /// <summary>DMY, MDY or YMD, as the current culture writes a short date.</summary>
+        internal static string DateOrder()
+        {
+            string pattern = CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
+            int d = pattern.IndexOf('d'), m = pattern.IndexOf('M'), y = pattern.IndexOf('y');
+            if (y < d && y < m) return "YMD";
+            return d < m ? "DMY" : "MDY";
+        }
+
+        internal static string Translate(string sql, NpgsqlConnection connection)
+        {
+            // "Delete T Where ..." has no FROM in T-SQL.
+            sql = Regex.Replace(sql, @"^\s*delete\s+(?!from\b)", "Delete from ", RegexOptions.IgnoreCase);
+            // "insert ... select scope_identity()" gives the new identity value.
+            sql = Regex.Replace(sql, @"\s*select\s+scope_identity\(\)\s*$", " returning lastval()", RegexOptions.IgnoreCase);
+            // A number glued to a keyword ("5and") is one token in T-SQL only.
+            sql = Regex.Replace(sql, @"(?<![\w'])(\d+)(and|or)\b", "$1 $2", RegexOptions.IgnoreCase);
+            // '' written to a date column stands for "no date".
+            foreach (var column in DateColumnsOf(connection))
+                sql = Regex.Replace(sql, @"\b(" + Regex.Escape(column) + @")\s*=\s*''", "$1=NULL", RegexOptions.IgnoreCase);
+            return sql;
+        }
+
+        private static HashSet<string> DateColumnsOf(NpgsqlConnection connection)
+        {
+            lock (DateColumns)
+            {
+                if (DateColumns.TryGetValue(connection.ConnectionString, out var found)) return found;
+                var columns = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+                using (var cmd = new NpgsqlCommand("select distinct column_name from information_schema.columns " +
+                                                   "where table_schema = 'public' and data_type in ('date', 'timestamp without time zone')", connection))
+                using (var reader = cmd.ExecuteReader())
+                    while (reader.Read()) columns.Add(reader.GetString(0));
+                DateColumns[connection.ConnectionString] = columns;
+                return columns;
+            }
+        }
+    }
+}

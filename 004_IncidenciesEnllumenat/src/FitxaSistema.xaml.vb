@@ -233,7 +233,7 @@ Partial Public Class FitxaSistema
         End If
     End Sub
     Private Sub ComprovarSistemaExistent()
-        If _sistema.DadaExistent("sistema", "'" & Replace(CStr(cboSistema.SelectedValue), "'", "''") & "'") Then
+        If _sistema.DadaExistent("sistema", "'" & Replace(cboSistema.Text, "'", "''") & "'") Then
             Throw New Exception("Ja existeix un sistema a la base de dades amb aquest nom.")
         End If
     End Sub

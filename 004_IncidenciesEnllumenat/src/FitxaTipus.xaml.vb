@@ -60,7 +60,7 @@ Partial Public Class FitxaTipus
             txtUsuariAlta.Text = _dtUsuari.Rows(0).Item(5)
 
             If .Usuari_Baixa <> "" Then
-                _dtUsuari = _usuari.ObtenirUsuaris("Usuaris.codUsuari=" & .Usuari_Baixa)
+                _dtUsuari = _usuari.ObtenirUsuaris("Usuaris.login='" & .Usuari_Baixa.Replace("'", "''") & "'")
                 txtUsuariBaixa.Text = _dtUsuari.Rows(0).Item(5)
             Else
                 txtUsuariBaixa.Text = ""

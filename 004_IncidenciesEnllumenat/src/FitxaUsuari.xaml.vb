@@ -226,6 +226,15 @@ Public Class FitxaUsuari
         End If
     End Sub
 
+    ''' <summary>
+    ''' The profile left unchecked is removed, so a changed profile does not keep both.
+    ''' </summary>
+    Private Sub rdPerfil_Unchecked(sender As Object, e As RoutedEventArgs) Handles rdAdministrador.Unchecked, rdOficinista.Unchecked, rdTecnic.Unchecked
+        If _carregant = False Then
+            _usuari.EliminarPerfil(If(sender Is rdAdministrador, "Administrador", If(sender Is rdOficinista, "Oficinista", "Tecnic")))
+        End If
+    End Sub
+
     Private Sub txtCP_KeyDown(sender As Object, e As Input.KeyEventArgs) Handles txtCP.KeyDown
         NomesNumeros(sender, e)
     End Sub

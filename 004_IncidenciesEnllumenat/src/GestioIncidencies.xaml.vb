@@ -78,9 +78,9 @@ Partial Public Class GestioIncidencies
             If (Date.Compare(dataCancel.SelectedDate, Nothing) <> 0) Then
 
                 If _filtre = "" Then
-                    _filtre = " s.data_baixa = '" & dataCancel.SelectedDate & "' "
+                    _filtre = " i.data_cancel = '" & dataCancel.SelectedDate & "' "
                 Else
-                    _filtre = _filtre & " and s.data_baixa = '" & dataCancel.SelectedDate & "' "
+                    _filtre = _filtre & " and i.data_cancel = '" & dataCancel.SelectedDate & "' "
                 End If
             End If
 

@@ -158,15 +158,11 @@ Public Class Incidencies
         End If
 
         If sFiltreGest <> "" Then
-            If _filtre = "" Then
-                _filtre = " and " & sFiltreGest
-            End If
+            _filtre &= " and " & sFiltreGest
         End If
 
         If sFiltreTec <> "" Then
-            If _filtre = "" Then
-                _filtre = " and " & sFiltreTec
-            End If
+            _filtre &= " and " & sFiltreTec
         End If
 
         _select = "SELECT i.codIncidencia,  u.login As gestor, us.login as tecnic, s.sistema, i.adreça, i.cp, i.estat, i.data_obertura, i.data_tancament, i.data_cancel FROM Usuaris u INNER JOIN Incidencies i ON u.codUsuari = i.codGestor INNER JOIN Usuaris us ON us.codUsuari = i.codTecnic INNER JOIN SistemesEnllumenat s ON i.codSistema = s.codSistema " & _filtre & " ORDER BY i.data_obertura DESC "

@@ -131,7 +131,7 @@ Partial Public Class FitxaSistema
         Dim tip_sis As TipusSistema = New TipusSistema
 
         ' Only types with no usuari_baixa are offered.
-        cboTipus.ItemsSource = tip_sis.ObtenirTipusCbo("usuari_baixa is null").DefaultView
+        cboTipus.ItemsSource = tip_sis.ObtenirTipusCbo("usuari_baixa is null or usuari_baixa=''").DefaultView
         cboTipus.DisplayMemberPath = "tipus"
         cboTipus.SelectedValuePath = "codTipus"
     End Sub

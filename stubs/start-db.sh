@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Stand-in for the SQL Server that holds GestioIncidental: starts a PostgreSQL 15 cluster on
-# 127.0.0.1:5433 in the ignored folder .pgdata, creates the database and loads the T-SQL
+# 127.0.0.1:5433 in the ignored folder .pgdata (or, where the server can't reach the checkout, in
+# $TMPDIR), creates the database and loads the T-SQL
 # compatibility script and the schema (database/GestioIncidental.sql). Safe to run twice.
 set -euo pipefail
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
@@ -8,6 +9,8 @@ DATA="$ROOT/.pgdata"
 PORT=5433
 BIN="$(ls -d /usr/lib/postgresql/*/bin | sort -V | tail -1)"
 if [ "$(id -u)" = 0 ]; then as_pg() { runuser -u postgres -- "$@"; }; else as_pg() { "$@"; }; fi
+# The server runs as postgres, which may not reach a checkout under a private folder such as /root.
+if [ "$(id -u)" = 0 ] && ! as_pg test -x "$ROOT"; then DATA="${TMPDIR:-/tmp}/GestioIncidental-pgdata"; fi
 
 if [ ! -s "$DATA/PG_VERSION" ]; then
     mkdir -p "$DATA"

@@ -1,8 +1,8 @@
 #!/usr/bin/env bash
 # Stand-in for the SQL Server that holds GestioIncidental: starts a PostgreSQL 15 cluster on
 # 127.0.0.1:5433 in the ignored folder .pgdata (or, where the server can't reach the checkout, in
-# $TMPDIR), creates the database and loads the T-SQL
-# compatibility script and the schema (database/GestioIncidental.sql). Safe to run twice.
+# $TMPDIR), creates the database and loads the T-SQL compatibility script and the schema
+# (database/GestioIncidental.sql). Safe to run twice.
 set -euo pipefail
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 DATA="$ROOT/.pgdata"

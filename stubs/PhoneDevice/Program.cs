@@ -32,7 +32,7 @@ while ((line = Console.ReadLine()) != null && line.Trim() != "quit")
         if (line.StartsWith("click "))
             ((Button)Find(page, line.Substring(6).Trim())).PerformClick();
         else if (line.StartsWith("select "))
-            Descendants(page).OfType<ListBox>().First().SelectedIndex = int.Parse(line.Substring(7));
+            Xaml.Descendants(page).OfType<ListBox>().First().SelectedIndex = int.Parse(line.Substring(7));
         else if (line.Contains('='))
         {
             string name = line.Substring(0, line.IndexOf('=')), text = line.Substring(line.IndexOf('=') + 1);
@@ -57,7 +57,7 @@ object Find(Page page, string name) => page.FindName(name) ?? throw new Argument
 void Show(Page page)
 {
     Console.WriteLine("+---- " + page.GetType().Name);
-    foreach (var element in Descendants(page).Where(e => e.Visibility == Visibility.Visible))
+    foreach (var element in Xaml.Descendants(page).Where(e => e.Visibility == Visibility.Visible))
     {
         switch (element)
         {
@@ -73,5 +73,3 @@ void Show(Page page)
     }
     Console.WriteLine("+----");
 }
-
-static System.Collections.Generic.IEnumerable<FrameworkElement> Descendants(object element) => Xaml.Descendants(element);

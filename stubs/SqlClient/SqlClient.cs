@@ -8,7 +8,7 @@ using Npgsql;
 
 namespace System.Data.SqlClient
 {
-    public sealed class SqlConnection : IDisposable
+    public sealed class SqlConnection
     {
         internal NpgsqlConnection Inner = new NpgsqlConnection();
 
@@ -23,8 +23,6 @@ namespace System.Data.SqlClient
         }
 
         public void Close() => Inner.Close();
-
-        public void Dispose() => Inner.Dispose();
     }
 
     public sealed class SqlParameter
@@ -52,7 +50,7 @@ namespace System.Data.SqlClient
         }
     }
 
-    public sealed class SqlCommand : IDisposable
+    public sealed class SqlCommand
     {
         internal readonly NpgsqlCommand Inner;
 
@@ -69,11 +67,9 @@ namespace System.Data.SqlClient
         public object ExecuteScalar() => Inner.ExecuteScalar();
 
         public SqlDataReader ExecuteReader(CommandBehavior behavior) => new SqlDataReader(Inner.ExecuteReader(behavior));
-
-        public void Dispose() => Inner.Dispose();
     }
 
-    public sealed class SqlDataReader : IDisposable
+    public sealed class SqlDataReader
     {
         private readonly NpgsqlDataReader _inner;
 
@@ -83,7 +79,6 @@ namespace System.Data.SqlClient
         public int GetInt32(int i) => _inner.GetInt32(i);
         public string GetString(int i) => _inner.GetString(i);
         public void Close() => _inner.Close();
-        public void Dispose() => _inner.Dispose();
     }
 
     public sealed class SqlDataAdapter

@@ -98,6 +98,11 @@ Public Class FitxaUsuari
                 ' deactivation date".
                 .Data_Baixa = IIf(dataBaixa.SelectedDate.ToString = "", Date.MinValue, dataBaixa.SelectedDate)
                 .Usuari_Baixa = txtUsuariBaixa.Text.Trim
+                ' _usuari keeps its loaded profile until the checks have passed; the profiles left
+                ' unchecked are removed only now, so a changed profile does not keep both.
+                If rdAdministrador.IsChecked = False Then .EliminarPerfil("Administrador")
+                If rdOficinista.IsChecked = False Then .EliminarPerfil("Oficinista")
+                If rdTecnic.IsChecked = False Then .EliminarPerfil("Tecnic")
                 Try
                     .Gravar()
                 Catch ex As Exception
@@ -223,15 +228,6 @@ Public Class FitxaUsuari
     Private Sub rdTecnic_Checked(sender As Object, e As RoutedEventArgs) Handles rdTecnic.Checked
         If _carregant = False Then
             _usuari.AfegirPerfil("Tecnic")
-        End If
-    End Sub
-
-    ''' <summary>
-    ''' The profile left unchecked is removed, so a changed profile does not keep both.
-    ''' </summary>
-    Private Sub rdPerfil_Unchecked(sender As Object, e As RoutedEventArgs) Handles rdAdministrador.Unchecked, rdOficinista.Unchecked, rdTecnic.Unchecked
-        If _carregant = False Then
-            _usuari.EliminarPerfil(If(sender Is rdAdministrador, "Administrador", If(sender Is rdOficinista, "Oficinista", "Tecnic")))
         End If
     End Sub
 

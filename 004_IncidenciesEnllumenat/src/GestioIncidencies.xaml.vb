@@ -113,7 +113,8 @@ Partial Public Class GestioIncidencies
 
         ' Status conditions are wrapped in parentheses so the ORs stay apart from the date
         ' conditions. With an opening date, Pendent and Tancada give " i.data_obertura='…' and
-        ' (i.estat='PENDENT' or i.estat='TANCADA')". Without a date, they stand alone.
+        ' (i.estat='PENDENT' or i.estat='TANCADA')". Without a date, they stand alone here, and
+        ' ObtenirIncidencies wraps the whole filter in parentheses.
         If _filtre <> "" Then
             If _filtreEstat <> "" Then
                 _filtre = _filtre & " and (" & _filtreEstat & ")"

@@ -154,7 +154,7 @@ Public Class Incidencies
         _filtre = ""
 
         If sFiltreInc <> "" Then
-            _filtre = " and " & sFiltreInc
+            _filtre = " and (" & sFiltreInc & ")"
         End If
 
         If sFiltreGest <> "" Then

@@ -53,6 +53,15 @@ Public Class IncidenciesTests
         Assert.Equal(tecnic.Login, CStr(dt.Rows(0)("tecnic")))
         Assert.Equal(2, New Incidencies().ObtenirIncidencies("", " i.codGestor ='" & gestor.codUsuari & "' ").Rows.Count)
         Assert.Equal(0, New Incidencies().ObtenirIncidencies("i.estat='TANCADA'", " i.codGestor ='" & gestor.codUsuari & "' ").Rows.Count)
+
+        ' Two ticked statuses, as GestioIncidencies passes them, on two systems: one row each.
+        Dim altreSistema = NouSistema()
+        Dim tancada = NovaIncidencia(gestor, tecnic, altreSistema)
+        tancada.Estat = "TANCADA"
+        tancada.Gravar()
+        dt = New Incidencies().ObtenirIncidencies("i.estat='PENDENT' or i.estat='TANCADA'", " i.codGestor ='" & gestor.codUsuari & "' ", " i.codTecnic ='" & tecnic.codUsuari & "' ")
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Equal(altreSistema.Sistema, CStr(dt.Select("codIncidencia=" & tancada.codIncidencia).Single()("sistema")))
     End Sub
 
     <Fact>

@@ -57,7 +57,7 @@ Public Class IncidenciesTests
         ' Two ticked statuses, as GestioIncidencies passes them, on two systems: one row each.
         Dim altreSistema = NouSistema()
         Dim tancada = NovaIncidencia(gestor, tecnic, altreSistema)
-        tancada.Estat = "TANCADA"
+        tancada.Estat = INC_ESTAT_TANC
         tancada.Gravar()
         dt = New Incidencies().ObtenirIncidencies("i.estat='PENDENT' or i.estat='TANCADA'", " i.codGestor ='" & gestor.codUsuari & "' ", " i.codTecnic ='" & tecnic.codUsuari & "' ")
         Assert.Equal(2, dt.Rows.Count)

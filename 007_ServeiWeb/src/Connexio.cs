@@ -34,7 +34,7 @@ public class Connexio
         _rootWebConfig = WebConfigurationManager.OpenWebConfiguration("/MyWebSiteRoot");
 
         //We check if connection string exits
-        if (0 < _rootWebConfig.ConnectionStrings.ConnectionStrings.Count)
+        if (_rootWebConfig.ConnectionStrings.ConnectionStrings["IncidenciesEnllumenat.MySettings.GestioIncidentalConnectionString"] != null)
         {
             //Extract the connection string info
             ConnectionStringSettings _connString = _rootWebConfig.ConnectionStrings.ConnectionStrings["IncidenciesEnllumenat.MySettings.GestioIncidentalConnectionString"];

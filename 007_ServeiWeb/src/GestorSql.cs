@@ -38,9 +38,14 @@ namespace ServeiWeb
             //Creem un dataSet per emmagatzemar les dades
             System.Data.DataSet _ds = new System.Data.DataSet();
             //Emplenem el dataSet amb les dades 
-            _sqlAdaptador.Fill(_ds);
-
-            _connexio.Tancar();
+            try
+            {
+                _sqlAdaptador.Fill(_ds);
+            }
+            finally
+            {
+                _connexio.Tancar();
+            }
 
             //Retornem el dataSet amb les dades de la taula
             return _ds;
@@ -61,9 +66,14 @@ namespace ServeiWeb
             //Creem un dataSet per emmagatzemar les dades
             System.Data.DataSet _ds = new System.Data.DataSet();
             //Emplenem el dataSet amb les dades 
-            _sqlAdaptador.Fill(_ds);
-
-            _connexio.Tancar();
+            try
+            {
+                _sqlAdaptador.Fill(_ds);
+            }
+            finally
+            {
+                _connexio.Tancar();
+            }
 
             //Retornem el dataSet amb les dades de la taula
             return _ds;
@@ -82,9 +92,14 @@ namespace ServeiWeb
             SqlDataAdapter _sqlAdaptador = new SqlDataAdapter(select, _connexio.ConnexioAct);
             _sqlAdaptador.SelectCommand.Parameters.AddRange(parametres);
             System.Data.DataSet _ds = new System.Data.DataSet();
-            _sqlAdaptador.Fill(_ds);
-
-            _connexio.Tancar();
+            try
+            {
+                _sqlAdaptador.Fill(_ds);
+            }
+            finally
+            {
+                _connexio.Tancar();
+            }
 
             return _ds;
         }
@@ -106,9 +121,14 @@ namespace ServeiWeb
 
             _sqlCommand = new SqlCommand("Update " + sTaula +
                                             " set " + sCampsValors + sFiltre, _connexio.ConnexioAct);
-            _sqlCommand.ExecuteNonQuery();
-
-            _connexio.Tancar();
+            try
+            {
+                _sqlCommand.ExecuteNonQuery();
+            }
+            finally
+            {
+                _connexio.Tancar();
+            }
 
         }
 
@@ -131,9 +151,14 @@ namespace ServeiWeb
             _sqlCommand = new SqlCommand("Update " + sTaula +
                                             " set " + sCampsValors + sFiltre, _connexio.ConnexioAct);
             _sqlCommand.Parameters.AddRange(parametres);
-            _sqlCommand.ExecuteNonQuery();
-
-            _connexio.Tancar();
+            try
+            {
+                _sqlCommand.ExecuteNonQuery();
+            }
+            finally
+            {
+                _connexio.Tancar();
+            }
         }
 
         /// <summary>

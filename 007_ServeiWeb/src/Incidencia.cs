@@ -52,6 +52,7 @@ public class Incidencia
         _select = "SELECT Usuaris.login FROM Usuaris INNER JOIN Incidencies ON Usuaris.codUsuari = Incidencies.codTecnic WHERE  Incidencies.codIncidencia=" + iCodInc;
         _dtUsu = _gestSql.ExecutarSql(_select).Tables[0];
 
+        if (_dtUsu.Rows.Count == 0) return false;
         System.Data.DataRow dr = _dtUsu.Rows[0];
         string sUsuari = (string)dr["login"];
 
@@ -59,18 +60,19 @@ public class Incidencia
         _filtre = "codIncidencia=" + iCodInc;
         if (sNouEst == INC_ESTAT_TANC)
         {
-            _camps = "estat=@estat,data_tancament='" + DateTime.Today + "', usuari_tancament =@usuari ";
+            _camps = "estat=@estat,data_tancament=@data, usuari_tancament =@usuari ";
         }
         if (sNouEst == INC_ESTAT_CANC)
         {
-            _camps = "estat=@estat,data_cancel='" + DateTime.Today + "', observacions_cancel=@motiu, usuari_cancel =@usuari ";
+            _camps = "estat=@estat,data_cancel=@data, observacions_cancel=@motiu, usuari_cancel =@usuari ";
         }
         try
         {
             _gestSql.Modificar(_taula, _camps, _filtre,
                                new SqlParameter("@estat", (object)sNouEst ?? ""),
                                new SqlParameter("@motiu", (object)sMotiuCancel ?? ""),
-                               new SqlParameter("@usuari", (object)sUsuari ?? ""));
+                               new SqlParameter("@usuari", (object)sUsuari ?? ""),
+                               new SqlParameter("@data", DateTime.Today));
             return true;
         }
         catch (Exception)
@@ -87,17 +89,23 @@ public class Incidencia
                   "Usuaris ON Incidencies.codTecnic = Usuaris.codUsuari WHERE Incidencies.codTecnic =" + idTecnic + " AND Incidencies.estat = 'PENDENT' ";
 
         _sqlDtRIncPend = _gestSql.ObtDataReader(_select);
-        while (_sqlDtRIncPend.Read())
+        try
         {
-            Incidencia _inc = new Incidencia();
+            while (_sqlDtRIncPend.Read())
+            {
+                Incidencia _inc = new Incidencia();
 
-            _inc._codIncidencia = _sqlDtRIncPend.GetInt32(0);
-            _inc._sistema = _sqlDtRIncPend.GetString(1);
-            _inc._adreça = _sqlDtRIncPend.GetString(2);
+                _inc._codIncidencia = _sqlDtRIncPend.GetInt32(0);
+                _inc._sistema = _sqlDtRIncPend.GetString(1);
+                _inc._adreça = _sqlDtRIncPend.GetString(2);
 
-            _incidencies.Add(_inc);
+                _incidencies.Add(_inc);
+            }
         }
-        _sqlDtRIncPend.Close();
+        finally
+        {
+            _sqlDtRIncPend.Close();
+        }
 
 
         return _incidencies;

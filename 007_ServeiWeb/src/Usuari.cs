@@ -1,3 +1,5 @@
+using System;
+using System.Security.Cryptography;
 using System.Web;
 using System.Data.SqlClient;
 
@@ -48,13 +50,12 @@ public class Usuari
     /// </summary>
     public void Buscar(string sUsuari, string sClau)
     {
-        _select = "SELECT Usuaris.codUsuari As Codi, Usuaris.nom +' '+  Usuaris.cognoms as NomComp, Usuaris.login as Usuari FROM Usuaris INNER JOIN UsuariPerfil ON Usuaris.codUsuari = UsuariPerfil.codUsuari WHERE " +
-                  " UsuariPerfil.codPerfil=" + ID_TEC + " and Usuaris.login=@login and Usuaris.password=@clau ";
+        _select = "SELECT Usuaris.codUsuari As Codi, Usuaris.nom +' '+  Usuaris.cognoms as NomComp, Usuaris.login as Usuari, Usuaris.password as Clau FROM Usuaris INNER JOIN UsuariPerfil ON Usuaris.codUsuari = UsuariPerfil.codUsuari WHERE " +
+                  " UsuariPerfil.codPerfil=" + ID_TEC + " and Usuaris.login=@login ";
 
         _dtUsu = _gestSql.ExecutarSql(_select,
-                                      new SqlParameter("@login", (object)sUsuari ?? ""),
-                                      new SqlParameter("@clau", (object)sClau ?? "")).Tables[0];
-        if (_dtUsu.Rows.Count > 0)
+                                      new SqlParameter("@login", (object)sUsuari ?? "")).Tables[0];
+        if (_dtUsu.Rows.Count > 0 && ClauCorrecta(sClau ?? "", (string)_dtUsu.Rows[0]["Clau"]))
         {
             System.Data.DataRow dr = _dtUsu.Rows[0];
 
@@ -69,6 +70,18 @@ public class Usuari
             _nomComplet = "";
         }
 
+    }
+
+    /// <summary>
+    /// La clau es desa com "sal:hash" en Base64 (PBKDF2-SHA256 amb una sal a l'atzar), tal com
+    /// l'escriu el programa de gestió
+    /// </summary>
+    private static bool ClauCorrecta(string sClau, string sDesada)
+    {
+        string[] parts = sDesada.Split(':');
+        if (parts.Length != 2) return false;
+        byte[] hash = Rfc2898DeriveBytes.Pbkdf2(sClau, Convert.FromBase64String(parts[0]), 100000, HashAlgorithmName.SHA256, 32);
+        return CryptographicOperations.FixedTimeEquals(hash, Convert.FromBase64String(parts[1]));
     }
     #endregion
 }

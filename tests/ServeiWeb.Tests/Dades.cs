@@ -1,4 +1,5 @@
 using System.Data.SqlClient;
+using System.Security.Cryptography;
 using ServeiWeb;
 
 namespace ServeiWeb.Tests;
@@ -25,9 +26,16 @@ static class Dades
     {
         int cod = Convert.ToInt32(Sql("insert into Usuaris (nom, cognoms, dni, data_alta, tlf, login, password) " +
                                       "values ('Nom', @login, @login, now(), '930000000', @login, @clau) returning codUsuari",
-                                      new SqlParameter("@login", login), new SqlParameter("@clau", clau)));
+                                      new SqlParameter("@login", login), new SqlParameter("@clau", Xifra(clau))));
         Sql("insert into UsuariPerfil values (@cod, @perfil)", new SqlParameter("@cod", cod), new SqlParameter("@perfil", perfil));
         return cod;
+    }
+
+    /// <summary>The password as the desktop program stores it: "salt:hash", PBKDF2-SHA256, in Base64.</summary>
+    public static string Xifra(string clau)
+    {
+        byte[] salt = RandomNumberGenerator.GetBytes(16);
+        return Convert.ToBase64String(salt) + ":" + Convert.ToBase64String(Rfc2898DeriveBytes.Pbkdf2(clau, salt, 100000, HashAlgorithmName.SHA256, 32));
     }
 
     public static int Sistema(string nom)

@@ -81,6 +81,20 @@ public class IncidenciesTests
     }
 
     [Fact]
+    public void ActEstatInc_refusa_un_estat_desconegut_sense_perdre_connexions()
+    {
+        string login = Dades.Unic("tec");
+        int inc = Dades.Incidencia(Dades.Usuari(login, "c", 3), Dades.Sistema(Dades.Unic("S")), "Carrer 1");
+
+        // Each refused update must give its connection back: the pool holds 100.
+        for (int i = 0; i < 101; i++)
+            Assert.False(_servei.ActEstatInc(inc, "PENDENT"));
+
+        Assert.True(_servei.ActEstatInc(inc, "TANCADA"));
+        Assert.Equal("TANCADA", Dades.Camp(inc, "estat"));
+    }
+
+    [Fact]
     public void ExisteixConnexioServWeb_respon_que_si()
     {
         Assert.True(_servei.ExisteixConnexioServWeb());

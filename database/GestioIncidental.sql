@@ -67,7 +67,9 @@ create table Incidencies (
 insert into Perfils (codPerfil, perfil) values (1, 'Administrador'), (2, 'Oficinista'), (3, 'Tecnic');
 
 -- The first administrator: password = login, so the program asks for a new one at the first login.
+-- Passwords are stored as "salt:hash" in Base64 (PBKDF2-SHA256, 100000 rounds); this one is 'admin'.
 insert into Usuaris (nom, cognoms, dni, data_alta, tlf, login, password)
-values ('Administrador', 'Sistema', '00000000T', date '2013-01-01', '000000000', 'admin', 'admin');
+values ('Administrador', 'Sistema', '00000000T', date '2013-01-01', '000000000', 'admin',
+        'E7ts4tOuK1yzfYQrd6az2Q==:8wnCowZptQ8jSX076C82dK7UYV3oQJoykkmxkByF2kg=');
 insert into UsuariPerfil (codUsuari, codPerfil)
 select codUsuari, 1 from Usuaris where login = 'admin';

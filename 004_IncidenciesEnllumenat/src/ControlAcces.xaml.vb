@@ -22,7 +22,7 @@ Public Class ControlAcces
                     txtUsuari.Clear()
                     txtPassword.Clear()
                     txtUsuari.Focus()
-                ElseIf usuariAct.Login = usuariAct.Password And (usuariAct.Login <> "" Or usuariAct.Password <> "") Then
+                ElseIf PasswordCorrecte(usuariAct.Login, usuariAct.Password) And (usuariAct.Login <> "" Or usuariAct.Password <> "") Then
                     MessageBox.Show("Ha de canviar la contrasenya", "Canvi de contrasenya", MessageBoxButton.OK, MessageBoxImage.Information)
                     frm_restablir_Password._usuari = txtUsuari.Text
                     txtPassword.Clear()

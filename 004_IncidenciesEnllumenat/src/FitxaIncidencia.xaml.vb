@@ -59,9 +59,9 @@ Public Class FitxaIncidencia
         ' A new fault opens today and is attributed to the logged-in user's login.
         dataObertura.SelectedDate = Date.Now.Date
         txtUsuariAlta.Text = usuariAct.Login
-        dataTancament.SelectedDate = "0:00:00"
+        dataTancament.SelectedDate = Nothing
         txtUsuariTanc.Text = ""
-        dataCancel.SelectedDate = "0:00:00"
+        dataCancel.SelectedDate = Nothing
         txtUsuariCancel.Text = ""
         txtObsCancel.Text = ""
         ' New faults always start as PENDENT.
@@ -184,12 +184,13 @@ Public Class FitxaIncidencia
                     ' Runs only after a successful save, so reopening a cancelled fault can only
                     ' follow a save.
                     CanviarEstat()
+                    ' The window stays open when the save throws, so the input is kept.
+                    Me.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error al guardar", MessageBoxButton.OK, MessageBoxImage.Error)
                 End Try
 
             End With
-            Me.Close()
         End If
     End Sub
 

@@ -163,12 +163,13 @@ Partial Public Class FitxaSistema
 
                 Try
                     .Gravar()
+                    ' The window stays open when Gravar throws, so the input is kept.
+                    Me.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error al guardar", MessageBoxButton.OK, MessageBoxImage.Error)
                 End Try
 
             End With
-            Me.Close()
         End If
     End Sub
     ''' <summary>

@@ -98,12 +98,12 @@ Partial Public Class FitxaTipus
                 .Usuari_Alta = _dtUsuari.Rows(0).Item(0)
                 Try
                     .Gravar()
+                    ' The window stays open when Gravar throws, so the input is kept.
+                    Me.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error al guardar", MessageBoxButton.OK, MessageBoxImage.Error)
                 End Try
             End With
-            ' The window closes whether or not Gravar succeeded.
-            Me.Close()
         End If
     End Sub
 

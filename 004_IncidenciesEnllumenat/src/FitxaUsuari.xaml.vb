@@ -105,12 +105,12 @@ Public Class FitxaUsuari
                 If rdTecnic.IsChecked = False Then .EliminarPerfil("Tecnic")
                 Try
                     .Gravar()
+                    ' The window stays open when Gravar throws, so the input is kept.
+                    Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error al guardar", MessageBoxButton.OK, MessageBoxImage.Error)
                 End Try
             End With
-            ' The window closes even when Gravar throws; the error message is the only notice.
-            Close()
         End If
     End Sub
 
@@ -127,12 +127,12 @@ Public Class FitxaUsuari
             Comprovar(txtUsuari, "l'usuari")
             ComprovarPerfils()
             With _usuari
-                ' The duplicate checks run only when editing and when the value differs from the
-                ' one loaded into _usuari.
-                If _codUsuari <> Nothing And .Dni <> txtDNI.Text.Trim Then
+                ' The duplicate checks run when the value differs from the one loaded into
+                ' _usuari, which for a new user is none.
+                If .Dni <> txtDNI.Text.Trim Then
                     ComprovarDNIExistent()
                 End If
-                If _codUsuari <> Nothing And .Login <> txtUsuari.Text.Trim Then
+                If .Login <> txtUsuari.Text.Trim Then
                     ComprovarUsuariExistent()
                 End If
             End With
@@ -161,13 +161,15 @@ Public Class FitxaUsuari
     End Sub
 
     ''' <summary>
-    ''' Either throws or returns True.
+    ''' Shows why and returns False when the profile can't change; it runs inside the radios'
+    ''' Checked handlers, where nothing would catch an exception.
     ''' </summary>
     Private Function CanviPerfilOK() As Boolean
         Dim func = False
         Dim incidencia As New Incidencies
         If _usuari.TePerfil("Tecnic") And incidencia.AssociadaIncidencia("codTecnic", _codUsuari) Then
-            Throw New Exception("No es pot modificar el perfil de l'usuari perquè té associada alguna incidència")
+            MessageBox.Show("No es pot modificar el perfil de l'usuari perquè té associada alguna incidència", "Usuari", MessageBoxButton.OK, MessageBoxImage.Information)
+            Return func
         End If
         func = True
         Return func
@@ -210,13 +212,13 @@ Public Class FitxaUsuari
     End Sub
 
     Private Sub rdAdministrador_Checked(sender As Object, e As RoutedEventArgs) Handles rdAdministrador.Checked
-        If _carregant = False And CanviPerfilOK() Then
+        If _carregant = False AndAlso CanviPerfilOK() Then
             _usuari.AfegirPerfil("Administrador")
         End If
     End Sub
 
     Private Sub rdOficinista_Checked(sender As Object, e As RoutedEventArgs) Handles rdOficinista.Checked
-        If _carregant = False And CanviPerfilOK() Then
+        If _carregant = False AndAlso CanviPerfilOK() Then
             _usuari.AfegirPerfil("Oficinista")
         End If
     End Sub

@@ -67,9 +67,9 @@ Partial Public Class GestioIncidencies
             If (Date.Compare(dataObertura.SelectedDate, Nothing) <> 0) Then
 
                 If _filtre = "" Then
-                    _filtre = " i.data_obertura ='" & dataObertura.SelectedDate & "' "
+                    _filtre = " i.data_obertura ='" & Format(dataObertura.SelectedDate, "yyyyMMdd") & "' "
                 Else
-                    _filtre = _filtre & " and s.data_obertura = '" & dataObertura.SelectedDate & "' "
+                    _filtre = _filtre & " and s.data_obertura = '" & Format(dataObertura.SelectedDate, "yyyyMMdd") & "' "
                 End If
             End If
         End If
@@ -78,9 +78,9 @@ Partial Public Class GestioIncidencies
             If (Date.Compare(dataCancel.SelectedDate, Nothing) <> 0) Then
 
                 If _filtre = "" Then
-                    _filtre = " i.data_cancel = '" & dataCancel.SelectedDate & "' "
+                    _filtre = " i.data_cancel = '" & Format(dataCancel.SelectedDate, "yyyyMMdd") & "' "
                 Else
-                    _filtre = _filtre & " and i.data_cancel = '" & dataCancel.SelectedDate & "' "
+                    _filtre = _filtre & " and i.data_cancel = '" & Format(dataCancel.SelectedDate, "yyyyMMdd") & "' "
                 End If
             End If
 

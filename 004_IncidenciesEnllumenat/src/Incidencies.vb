@@ -233,11 +233,11 @@ Public Class Incidencies
 
         If _codIncidencia = 0 Then
             _camps = "codGestor,codTecnic,codSistema,adreça,cp,estat,data_obertura,data_tancament,data_cancel,observacions_cancel,usuari_cancel,usuari_tancament "
-            _valors = _codGestor & "," & _codTecnic & "," & _codSistema & ",'" & Replace(_adreça, "'", "''") & "','" & Replace(_cp, "'", "''") & "','" & Replace(_estat, "'", "''") & "','" & _data_obertura & "',Null,Null,Null,Null,Null"
+            _valors = _codGestor & "," & _codTecnic & "," & _codSistema & ",'" & Replace(_adreça, "'", "''") & "','" & Replace(_cp, "'", "''") & "','" & Replace(_estat, "'", "''") & "','" & Format(_data_obertura, "yyyyMMdd") & "',Null,Null,Null,Null,Null"
             _codIncidencia = _gestSql.AfegirId(_taula, _camps, _valors)
         Else
             _filtre = "codIncidencia=" & _codIncidencia
-            _campsValors = "codGestor=" & _codGestor & ", codTecnic=" & _codTecnic & ", " & "codSistema=" & _codSistema & ", adreça='" & Replace(_adreça, "'", "''") & "', " & "cp='" & Replace(_cp, "'", "''") & "', estat='" & Replace(_estat, "'", "''") & "', data_obertura='" & _data_obertura & "', data_tancament='" & IIf(_data_tancament = Date.MinValue, "", _data_tancament) & "', data_cancel='" & IIf(_data_cancel = Date.MinValue, "", _data_cancel) & "', observacions_cancel='" & Replace(_observacions_cancel, "'", "''") & "', usuari_cancel='" & Replace(_usuari_cancel, "'", "''") & "', usuari_tancament='" & Replace(_usuari_tancament, "'", "''") & "' "
+            _campsValors = "codGestor=" & _codGestor & ", codTecnic=" & _codTecnic & ", " & "codSistema=" & _codSistema & ", adreça='" & Replace(_adreça, "'", "''") & "', " & "cp='" & Replace(_cp, "'", "''") & "', estat='" & Replace(_estat, "'", "''") & "', data_obertura='" & Format(_data_obertura, "yyyyMMdd") & "', data_tancament=" & IIf(_data_tancament = Date.MinValue, "Null", "'" & Format(_data_tancament, "yyyyMMdd") & "'") & ", data_cancel=" & IIf(_data_cancel = Date.MinValue, "Null", "'" & Format(_data_cancel, "yyyyMMdd") & "'") & ", observacions_cancel='" & Replace(_observacions_cancel, "'", "''") & "', usuari_cancel='" & Replace(_usuari_cancel, "'", "''") & "', usuari_tancament='" & Replace(_usuari_tancament, "'", "''") & "' "
             _gestSql.Modificar(_taula, _campsValors, _filtre)
         End If
     End Sub
@@ -265,7 +265,7 @@ Public Class Incidencies
 
         Select Case sNouEstat
             Case "CANCEL·LADA"
-                _camps = "estat='CANCEL·LADA',data_cancel='" & Date.Today & "', usuari_cancel='" & Replace(usuariAct.Login, "'", "''") & "', " & "observacions_cancel='Incidència cancel·lada per un gestor/administrador' "
+                _camps = "estat='CANCEL·LADA',data_cancel='" & Format(Date.Today, "yyyyMMdd") & "', usuari_cancel='" & Replace(usuariAct.Login, "'", "''") & "', " & "observacions_cancel='Incidència cancel·lada per un gestor/administrador' "
             Case "PENDENT"
                 _camps = "estat='PENDENT',data_cancel=NULL, usuari_cancel=NULL, observacions_cancel=NULL "
         End Select

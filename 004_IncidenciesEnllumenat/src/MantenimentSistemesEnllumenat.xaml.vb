@@ -39,9 +39,10 @@ Partial Public Class MantenimentSistemesEnllumenat
     End Sub
 
     Private Sub btnBuscar_Click(sender As Object, e As RoutedEventArgs) Handles btnBuscar.Click
+        CarregarFiltre()
         CarregarGrid()
         ' Filters are cleared after the grid loads. A second search with nothing reselected lists
-        ' every system.
+        ' every system; reloads after a change keep the searched filter.
         NetejarFiltres()
 
 
@@ -52,7 +53,6 @@ Partial Public Class MantenimentSistemesEnllumenat
 #Region "Carregar Dades"
 
     Private Sub CarregarGrid()
-        CarregarFiltre()
         _dtSistema = _sistema.ObtenirSistema(_filtre, _filtreTipus)
         CanviarDataBaixa(_dtSistema, 4, 5)
         grdSistemes.ItemsSource = _dtSistema.DefaultView
@@ -77,18 +77,18 @@ Partial Public Class MantenimentSistemesEnllumenat
                 ' date plus a system gives " s.data_alta ='…'  and s.sistema = '…' ".
                 If _filtre = "" Then
 
-                    _filtre = " s.data_alta ='" & dataAlta.SelectedDate & "' "
+                    _filtre = " s.data_alta ='" & Format(dataAlta.SelectedDate, "yyyyMMdd") & "' "
                 Else
-                    _filtre &= " and s.data_alta = '" & dataAlta.SelectedDate & "' "
+                    _filtre &= " and s.data_alta = '" & Format(dataAlta.SelectedDate, "yyyyMMdd") & "' "
                 End If
             End If
         End If
         If Not IsNothing(dataBaixa.SelectedDate) Then
             If dataBaixa.SelectedDate() <> CDate("00:00:00") Then
                 If _filtre = "" Then
-                    _filtre = " s.data_baixa = '" & dataBaixa.SelectedDate & "' "
+                    _filtre = " s.data_baixa = '" & Format(dataBaixa.SelectedDate, "yyyyMMdd") & "' "
                 Else
-                    _filtre &= " and s.data_baixa = '" & dataBaixa.SelectedDate & "' "
+                    _filtre &= " and s.data_baixa = '" & Format(dataBaixa.SelectedDate, "yyyyMMdd") & "' "
                 End If
 
             End If
@@ -187,6 +187,7 @@ Partial Public Class MantenimentSistemesEnllumenat
                     If resultat = MessageBoxResult.Yes Then
                         Try
                             _sistema.Esborrar(_codSistSelect)
+                            CarregarGrid()
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "Error a l'esborrar", MessageBoxButton.OK, MessageBoxImage.Error)
                         End Try

@@ -37,16 +37,16 @@ Public Class MantenimentTipus
     End Sub
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnBuscar.Click
+        CarregarFiltre()
         CarregarGrid()
 
-        ' Filters are cleared after the search, so later reloads from Modificar or Afegir rebuild
-        ' the filter from the now-empty controls.
+        ' Filters are cleared after the search; later reloads from Modificar, Afegir or Esborrar
+        ' keep the searched filter.
         NetejarFiltres()
     End Sub
 
     Private Sub CarregarGrid()
         'acta 073-repte 2.2 inici
-        CarregarFiltre()
         _dtTipus = _tipus.ObtenirTipus(_filtre)
         ModulGeneral.CanviarDataBaixa(_dtTipus, 4,5)
         'acta 073-repte2.2 final
@@ -72,9 +72,9 @@ Public Class MantenimentTipus
             If CDate(dataAlta.SelectedDate) <> DateTime.MinValue Then
                 ' The first condition opens the clause. Each later one is appended with "and".
                 If (_filtre = "") Then
-                    _filtre = " TipusSistema.data_alta ='" & dataAlta.SelectedDate & "' "
+                    _filtre = " TipusSistema.data_alta ='" & Format(dataAlta.SelectedDate, "yyyyMMdd") & "' "
                 Else
-                    _filtre = _filtre & " and TipusSistema.data_alta = '" & dataAlta.SelectedDate & "' "
+                    _filtre = _filtre & " and TipusSistema.data_alta = '" & Format(dataAlta.SelectedDate, "yyyyMMdd") & "' "
                 End If
             End If
         End If
@@ -82,9 +82,9 @@ Public Class MantenimentTipus
         If Not IsNothing(dataBaixa.SelectedDate) Then
             If CDate(dataBaixa.SelectedDate) <> DateTime.MinValue Then
                 If (_filtre = "") Then
-                    _filtre = " TipusSistema.data_baixa = '" & dataBaixa.SelectedDate & "' "
+                    _filtre = " TipusSistema.data_baixa = '" & Format(dataBaixa.SelectedDate, "yyyyMMdd") & "' "
                 Else
-                    _filtre = _filtre & " and TipusSistema.data_baixa = '" & dataBaixa.SelectedDate & "' "
+                    _filtre = _filtre & " and TipusSistema.data_baixa = '" & Format(dataBaixa.SelectedDate, "yyyyMMdd") & "' "
                 End If
             End If
         End If
@@ -166,6 +166,7 @@ Public Class MantenimentTipus
                 If result = vbYes Then
                     Try
                         _tipus.Esborrar(_codTipuSelect)
+                        CarregarGrid()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, "Error a l'esborrar", MessageBoxButton.OK, MessageBoxImage.Error)
                     End Try

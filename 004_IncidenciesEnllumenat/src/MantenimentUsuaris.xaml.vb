@@ -187,6 +187,7 @@ Partial Public Class MantenimentUsuaris
                         Try
                             'alerta
                             _usuaris.Esborrar(_codUsuSelect)
+                            CarregarGrid()
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "Error a l'esborrar", MessageBoxButton.OK, MessageBoxImage.Error)
                         End Try

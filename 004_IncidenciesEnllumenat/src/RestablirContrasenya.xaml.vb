@@ -24,7 +24,7 @@ Public Class RestablirContrasenya
 
     Private Function DadesCorrectes() As Boolean
         DadesCorrectes = False
-        If txtPasswordAct.Password <> usuariAct.Buscar_Password(_usuari) Then
+        If Not PasswordCorrecte(txtPasswordAct.Password, usuariAct.Buscar_Password(_usuari)) Then
             MessageBox.Show("La contrasenya antiga és incorrecte", "Error de contrasenya", MessageBoxButton.OK, MessageBoxImage.Error)
             txtPasswordAct.Clear()
             txtPasswordAct.Focus()
@@ -49,7 +49,7 @@ Public Class RestablirContrasenya
 
     Private Sub CanviarContrasenya()
         _taula = "Usuaris"
-        _camps = "password='" & Replace(txtPasswordNew1.Password, "'", "''") & "' "
+        _camps = "password='" & XifrarPassword(txtPasswordNew1.Password) & "' "
         _filtre = "login='" & Replace(_usuari, "'", "''") & "' "
         _gestSql.Modificar(_taula, _camps, _filtre)
     End Sub

@@ -144,19 +144,19 @@ Public Class SistemesEnllumenat
         _taula = "SistemesEnllumenat"
         If _codSistema = 0 Then
             _camps = "sistema,codTipus,data_alta,data_baixa,usuari_baixa,usuari_alta "
-            _valors = "'" & Replace(_sistema, "'", "''") & "','" & CStr(_codTipus) & "','" & CStr(_data_alta) & "',Null,Null," & _usuari_alta
+            _valors = "'" & Replace(_sistema, "'", "''") & "','" & CStr(_codTipus) & "','" & Format(_data_alta, "yyyyMMdd") & "',Null,Null," & _usuari_alta
             _codSistema = _gestSql.AfegirId(_taula, _camps, _valors)
         Else
             _filtre = "codSistema=" & _codSistema
             _campsValors = "sistema='" & Replace(_sistema, "'", "''") & "', codTipus='" & CStr(_codTipus) & "', " _
-                           & "data_baixa='" & IIf(CDate(_data_baixa) = #12:00:00 AM#, "", _data_baixa) & "' ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
+                           & "data_baixa=" & IIf(CDate(_data_baixa) = #12:00:00 AM#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
             _gestSql.Modificar(_taula, _campsValors, _filtre)
         End If
     End Sub
 
     Public Sub Esborrar(ByVal idSistema As Integer)
         _taula = "SistemesEnllumenat"
-        _camps = "data_baixa='" & Date.Now.Date & "', usuari_baixa='" & usuariAct.Login & "' "
+        _camps = "data_baixa='" & Format(Date.Now.Date, "yyyyMMdd") & "', usuari_baixa='" & Replace(usuariAct.Login, "'", "''") & "' "
         _filtre = "codSistema=" & idSistema
         _gestSql.Modificar(_taula, _camps, _filtre)
     End Sub

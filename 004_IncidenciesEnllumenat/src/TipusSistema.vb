@@ -129,19 +129,19 @@ Public Class TipusSistema
         _taula = "TipusSistema"
         If _codTipus = 0 Then
             _camps = "tipus,detall,data_alta,data_baixa,usuari_baixa,usuari_alta "
-            _valors = "'" & Replace(_tipus, "'", "''") & "','" & Replace(_detall, "'", "''") & "','" & CStr(_data_alta) & "',Null,Null," & _usuari_alta
+            _valors = "'" & Replace(_tipus, "'", "''") & "','" & Replace(_detall, "'", "''") & "','" & Format(_data_alta, "yyyyMMdd") & "',Null,Null," & _usuari_alta
             _codTipus = _gestSql.AfegirId(_taula, _camps, _valors)
         Else
             _filtre = "codTipus=" & _codTipus
             _campsValors = "tipus='" & Replace(_tipus, "'", "''") & "', detall='" & Replace(_detall, "'", "''") & "', " _
-                           & "data_baixa='" & IIf(CDate(_data_baixa) = #12:00:00 AM#, "", _data_baixa) & "' ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
+                           & "data_baixa=" & IIf(CDate(_data_baixa) = #12:00:00 AM#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
             _gestSql.Modificar(_taula, _campsValors, _filtre)
         End If
     End Sub
 
     Public Sub Esborrar(ByVal idTipus As Integer)
         _taula = "TipusSistema"
-        _camps = "data_baixa='" & Date.Now.Date & "', usuari_baixa='" & usuariAct.Login & "' "
+        _camps = "data_baixa='" & Format(Date.Now.Date, "yyyyMMdd") & "', usuari_baixa='" & Replace(usuariAct.Login, "'", "''") & "' "
         _filtre = "codTipus=" & idTipus
         _gestSql.Modificar(_taula, _camps, _filtre)
     End Sub

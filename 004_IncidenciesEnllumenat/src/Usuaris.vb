@@ -163,7 +163,7 @@ Public Class Usuaris
         'Obtenim dataTable usuaris per a carregar-ho al combo
         _filtre = ""
         If sFiltre <> "" Then _filtre = "and " & sFiltre & " "
-        _select = "SELECT u.codUsuari, u.login FROM Usuaris u INNER JOIN UsuariPerfil up ON u.codUsuari = up.codUsuari Where (u.usuari_baixa is null OR u.usuari_baixa='') " & _filtre & " ORDER BY u.codUsuari, u.login "
+        _select = "SELECT distinct u.codUsuari, u.login FROM Usuaris u INNER JOIN UsuariPerfil up ON u.codUsuari = up.codUsuari Where (u.usuari_baixa is null OR u.usuari_baixa='') " & _filtre & " ORDER BY u.codUsuari, u.login "
         _dtUsuari = _gestSql.ExecutarSql(_select).Tables(0)
         Return _dtUsuari
     End Function
@@ -172,11 +172,11 @@ Public Class Usuaris
         'Obtenim l'objecte usuari
         _taula = "Usuaris "
         _camps = "*"
-        _filtre = "login='" & Replace(sLogin, "'", "''") & "' and password='" & Replace(sPassword, "'", "''") & "'"
+        _filtre = "login='" & Replace(sLogin, "'", "''") & "'"
         _ordre = "nom"
         _dtUsuari = _gestSql.ExecutarSql(_taula, _camps, _filtre, _ordre).Tables(0)
 
-        If _dtUsuari.Rows.Count > 0 Then
+        If _dtUsuari.Rows.Count > 0 AndAlso PasswordCorrecte(sPassword, _dtUsuari.Rows(0)("password")) Then
             Carregar()
         Else
             Buidar()
@@ -253,13 +253,13 @@ Public Class Usuaris
         'guardem l'objecte usuari
         _taula = "Usuaris"
         If _codUsuari = 0 Then
-            _password = _login
+            _password = XifrarPassword(_login)
             _camps = "nom,cognoms,dni,data_alta,adreça,cp,mobil,tlf,email,login,password,data_baixa,usuari_baixa "
-            _valors = "'" & Replace(_nom, "'", "''") & "','" & Replace(_cognoms, "'", "''") & "','" & Replace(_dni, "'", "''") & "', " & "'" & _data_alta & "'," & IIf(_adreça <> "", "'" & Replace(_adreça, "'", "''") & "'", "Null") & ", " & IIf(_cp <> "", "'" & Replace(_cp, "'", "''") & "'", "Null") & ", " & IIf(_mobil <> "", "'" & Replace(_mobil, "'", "''") & "'", "Null") & ", " & "'" & Replace(_telf, "'", "''") & "', " & IIf(_email <> "", "'" & Replace(_email, "'", "''") & "'", "Null") & ", " & "'" & Replace(_login, "'", "''") & "','" & Replace(_password, "'", "''") & "',Null,Null "
+            _valors = "'" & Replace(_nom, "'", "''") & "','" & Replace(_cognoms, "'", "''") & "','" & Replace(_dni, "'", "''") & "', " & "'" & Format(_data_alta, "yyyyMMdd") & "'," & IIf(_adreça <> "", "'" & Replace(_adreça, "'", "''") & "'", "Null") & ", " & IIf(_cp <> "", "'" & Replace(_cp, "'", "''") & "'", "Null") & ", " & IIf(_mobil <> "", "'" & Replace(_mobil, "'", "''") & "'", "Null") & ", " & "'" & Replace(_telf, "'", "''") & "', " & IIf(_email <> "", "'" & Replace(_email, "'", "''") & "'", "Null") & ", " & "'" & Replace(_login, "'", "''") & "','" & Replace(_password, "'", "''") & "',Null,Null "
             _codUsuari = _gestSql.AfegirId(_taula, _camps, _valors)
         Else
             _filtre = "codUsuari=" & _codUsuari
-            _campsValors = "nom='" & Replace(_nom, "'", "''") & "', cognoms='" & Replace(_cognoms, "'", "''") & "', " & "dni='" & Replace(_dni, "'", "''") & "',data_alta='" & _data_alta & "', adreça='" & Replace(_adreça, "'", "''") & "', " & "cp='" & Replace(_cp, "'", "''") & "', mobil='" & Replace(_mobil, "'", "''") & "', " & "tlf='" & Replace(_telf, "'", "''") & "', email='" & Replace(_email, "'", "''") & "', " & "login='" & Replace(_login, "'", "''") & "', data_baixa='" & IIf(_data_baixa = #0:00:00#, "", _data_baixa) & "' ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
+            _campsValors = "nom='" & Replace(_nom, "'", "''") & "', cognoms='" & Replace(_cognoms, "'", "''") & "', " & "dni='" & Replace(_dni, "'", "''") & "',data_alta='" & Format(_data_alta, "yyyyMMdd") & "', adreça='" & Replace(_adreça, "'", "''") & "', " & "cp='" & Replace(_cp, "'", "''") & "', mobil='" & Replace(_mobil, "'", "''") & "', " & "tlf='" & Replace(_telf, "'", "''") & "', email='" & Replace(_email, "'", "''") & "', " & "login='" & Replace(_login, "'", "''") & "', data_baixa=" & IIf(_data_baixa = #0:00:00#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
             _gestSql.Modificar(_taula, _campsValors, _filtre)
         End If
 
@@ -269,7 +269,7 @@ Public Class Usuaris
     Public Sub Esborrar(ByVal idUsuari As Integer)
         _taula = "Usuaris"
         'eliminem logic de l'usuari de la BD
-        _camps = "data_baixa='" & DateTime.Now.Date & "', usuari_baixa='" & usuariAct.Login & "' "
+        _camps = "data_baixa='" & Format(DateTime.Now.Date, "yyyyMMdd") & "', usuari_baixa='" & Replace(usuariAct.Login, "'", "''") & "' "
         _filtre = "codUsuari=" & idUsuari
         _gestSql.Modificar(_taula, _camps, _filtre)
     End Sub
@@ -305,6 +305,7 @@ Public Class Usuaris
         'Obtenim els perfils de l'usuari
         _select = "SELECT  p.codPerfil, p.perfil FROM    UsuariPerfil up INNER JOIN Perfils p ON up.codPerfil = p.codPerfil where up.codUsuari=" & _codUsuari
         Dim dt As DataTable = _gestSql.ExecutarSql(_select).Tables(0)
+        _perfils.Clear()
 
         'recorren els perfils del usuari
         For fila = 0 To dt.Rows.Count - 1
@@ -359,7 +360,7 @@ Public Class Usuaris
     Public Sub CanviarContrasenya(ByVal sLogin As String)
         _taula = "Usuaris"
         _filtre = "login='" & Replace(sLogin, "'", "''") & "' "
-        _campsValors = "password='" & Replace(sLogin, "'", "''") & "' "
+        _campsValors = "password='" & XifrarPassword(sLogin) & "' "
         _gestSql.Modificar(_taula, _campsValors, _filtre)
     End Sub
 End Class

@@ -10,7 +10,9 @@ Public Class UsuarisTests
         Assert.Equal(nou.codUsuari, usuari.codUsuari)
         Assert.True(usuari.TePerfil("Oficinista"))
         Assert.False(usuari.TePerfil("Tecnic"))
-        Assert.Equal(usuari.Login, usuari.Password)
+        ' The password starts as the login, kept only as a salted hash.
+        Assert.NotEqual(usuari.Login, usuari.Password)
+        Assert.True(PasswordCorrecte(usuari.Login, usuari.Password))
         Assert.True(usuari.Data_Baixa = Nothing)
     End Sub
 
@@ -34,12 +36,13 @@ Public Class UsuarisTests
     Public Sub CanviarContrasenya_torna_la_clau_al_login()
         Dim nou = NouUsuari("Administrador")
         Dim gestor As New GestorSql
-        gestor.Modificar("Usuaris", "password='nova'", "codUsuari=" & nou.codUsuari)
-        Assert.Equal("nova", nou.Buscar_Password(nou.Login))
+        gestor.Modificar("Usuaris", "password='" & XifrarPassword("nova") & "'", "codUsuari=" & nou.codUsuari)
+        Assert.True(PasswordCorrecte("nova", nou.Buscar_Password(nou.Login)))
 
         nou.CanviarContrasenya(nou.Login)
 
-        Assert.Equal(nou.Login, nou.Buscar_Password(nou.Login))
+        Assert.True(PasswordCorrecte(nou.Login, nou.Buscar_Password(nou.Login)))
+        Assert.NotEqual(nou.Login, nou.Buscar_Password(nou.Login))
         Assert.Equal("", nou.Buscar_Password(Unic("ningu")))
     End Sub
 
@@ -60,6 +63,8 @@ Public Class UsuarisTests
     Public Sub Gravar_modifica_les_dades_i_afegeix_el_perfil()
         Dim nou = NouUsuari("Tecnic")
         Dim usuari As New Usuaris
+        ' Looked up twice, the profiles are not doubled (saving them twice would break the key).
+        usuari.Buscar(nou.codUsuari)
         usuari.Buscar(nou.codUsuari)
 
         usuari.Adreça = "Carrer d'Avall 3"
@@ -72,7 +77,7 @@ Public Class UsuarisTests
         Assert.True(desat.TePerfil("Oficinista"))
         Assert.True(desat.TePerfil("Tecnic"))
         Assert.True(desat.Data_Baixa = Nothing)
-        Assert.Equal(nou.Login, desat.Password)
+        Assert.True(PasswordCorrecte(nou.Login, desat.Password))
     End Sub
 
     <Fact>

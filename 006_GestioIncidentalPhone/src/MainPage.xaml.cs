@@ -94,8 +94,10 @@ namespace GestioIncidentalPhone
         {
             try
             {
-                // On error or cancellation nothing changes and the waiting message stays on
-                // screen.
+                // A failed call brings its error in the event args: it is thrown here so that the
+                // catch blocks below show it. On cancellation nothing changes.
+                if (tecnicAct.Error != null)
+                    throw tecnicAct.Error;
                 if (!tecnicAct.Cancelled && tecnicAct.Error == null)
                 {
                     // A CodUsuari of 0 marks a failed check; any other value counts as a valid
@@ -107,9 +109,8 @@ namespace GestioIncidentalPhone
                     else
                     {
                         this.OcultaMissatgeAvis();
-                        // The values go into the query string as they are, so an & or = inside a
-                        // name would split it into extra keys.
-                        string cadena = string.Format("codTecnic={0}&NomComplet={1}&Login={2}", tecnicAct.Result.CodUsuari, tecnicAct.Result.NomComplet,tecnicAct.Result.Login);
+                        // The values are escaped, so an & or = inside a name stays in its own key.
+                        string cadena = string.Format("codTecnic={0}&NomComplet={1}&Login={2}", tecnicAct.Result.CodUsuari, Uri.EscapeDataString(tecnicAct.Result.NomComplet), Uri.EscapeDataString(tecnicAct.Result.Login));
                         base.NavigationService.Navigate(new Uri("/PagInci.xaml?" + cadena, UriKind.Relative));
                     }
                 }

@@ -19,6 +19,17 @@ public class PaginesTests
         app.Entra(login, "altra");
         Assert.Equal("Usuari o Password incorrecta", app.Control<TextBlock>("txbAvis").Text);
         Assert.IsType<MainPage>(app.Pagina());
+
+        // With no service to answer, the failure is shown instead of the waiting message.
+        string servei = Environment.GetEnvironmentVariable("SERVEIWEB_URL");
+        Environment.SetEnvironmentVariable("SERVEIWEB_URL", "http://127.0.0.1:9/Incidencies.svc");
+        try
+        {
+            app.Entra(login, "clau1");
+        }
+        finally { Environment.SetEnvironmentVariable("SERVEIWEB_URL", servei); }
+        Assert.StartsWith("Error en la comunicació.", app.Control<TextBlock>("txbAvis").Text);
+        Assert.IsType<MainPage>(app.Pagina());
     }
 
     [Fact]

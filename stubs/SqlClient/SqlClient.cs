@@ -1,7 +1,6 @@
 // Stand-in for SQL Server and its client (System.Data.SqlClient): the members the project calls,
 // handing on to PostgreSQL through Npgsql. Only the T-SQL that the program's own SQL uses is
 // translated (see TSql.Translate).
-using System.Collections.Generic;
 using System.Globalization;
 using System.Text.RegularExpressions;
 using Npgsql;
@@ -56,7 +55,7 @@ namespace System.Data.SqlClient
 
         public SqlCommand(string cmdText, SqlConnection connection)
         {
-            Inner = new NpgsqlCommand(TSql.Translate(cmdText, connection.Inner), connection.Inner);
+            Inner = new NpgsqlCommand(TSql.Translate(cmdText), connection.Inner);
             Parameters = new SqlParameterCollection(Inner.Parameters);
         }
 
@@ -102,8 +101,6 @@ namespace System.Data.SqlClient
     /// <summary>The few T-SQL forms of the program's own SQL that PostgreSQL reads otherwise.</summary>
     internal static class TSql
     {
-        private static readonly Dictionary<string, HashSet<string>> DateColumns = new();
-
         /// <summary>DMY, MDY or YMD, as the current culture writes a short date.</summary>
         internal static string DateOrder()
         {
@@ -113,7 +110,7 @@ namespace System.Data.SqlClient
             return d < m ? "DMY" : "MDY";
         }
 
-        internal static string Translate(string sql, NpgsqlConnection connection)
+        internal static string Translate(string sql)
         {
             // "Delete T Where ..." has no FROM in T-SQL.
             sql = Regex.Replace(sql, @"^\s*delete\s+(?!from\b)", "Delete from ", RegexOptions.IgnoreCase);
@@ -121,25 +118,7 @@ namespace System.Data.SqlClient
             sql = Regex.Replace(sql, @"\s*select\s+scope_identity\(\)\s*$", " returning lastval()", RegexOptions.IgnoreCase);
             // A number glued to a keyword ("5and") is one token in T-SQL only.
             sql = Regex.Replace(sql, @"(?<![\w'])(\d+)(and|or)\b", "$1 $2", RegexOptions.IgnoreCase);
-            // '' written to a date column stands for "no date".
-            foreach (var column in DateColumnsOf(connection))
-                sql = Regex.Replace(sql, @"\b(" + Regex.Escape(column) + @")\s*=\s*''", "$1=NULL", RegexOptions.IgnoreCase);
             return sql;
-        }
-
-        private static HashSet<string> DateColumnsOf(NpgsqlConnection connection)
-        {
-            lock (DateColumns)
-            {
-                if (DateColumns.TryGetValue(connection.ConnectionString, out var found)) return found;
-                var columns = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
-                using (var cmd = new NpgsqlCommand("select distinct column_name from information_schema.columns " +
-                                                   "where table_schema = 'public' and data_type in ('date', 'timestamp without time zone')", connection))
-                using (var reader = cmd.ExecuteReader())
-                    while (reader.Read()) columns.Add(reader.GetString(0));
-                DateColumns[connection.ConnectionString] = columns;
-                return columns;
-            }
         }
     }
 }

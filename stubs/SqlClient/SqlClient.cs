@@ -1,7 +1,6 @@
 // Stand-in for SQL Server and its client (System.Data.SqlClient): the members the project calls,
 // handing on to PostgreSQL through Npgsql. Only the T-SQL that the program's own SQL uses is
 // translated (see TSql.Translate).
-using System.Globalization;
 using System.Text.RegularExpressions;
 using Npgsql;
 
@@ -15,9 +14,7 @@ namespace System.Data.SqlClient
 
         public void Open()
         {
-            // Dates are written in the program's culture, so the server reads them in its day/month order.
-            var builder = new NpgsqlConnectionStringBuilder(ConnectionString) { Options = "-c DateStyle=ISO," + TSql.DateOrder() };
-            Inner.ConnectionString = builder.ConnectionString;
+            Inner.ConnectionString = ConnectionString;
             Inner.Open();
         }
 
@@ -101,15 +98,6 @@ namespace System.Data.SqlClient
     /// <summary>The few T-SQL forms of the program's own SQL that PostgreSQL reads otherwise.</summary>
     internal static class TSql
     {
-        /// <summary>DMY, MDY or YMD, as the current culture writes a short date.</summary>
-        internal static string DateOrder()
-        {
-            string pattern = CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
-            int d = pattern.IndexOf('d'), m = pattern.IndexOf('M'), y = pattern.IndexOf('y');
-            if (y < d && y < m) return "YMD";
-            return d < m ? "DMY" : "MDY";
-        }
-
         internal static string Translate(string sql)
         {
             // "Delete T Where ..." has no FROM in T-SQL.

@@ -1,3 +1,5 @@
+using System.Globalization;
+
 namespace ServeiWeb.Tests;
 
 public class IncidenciesTests
@@ -57,7 +59,14 @@ public class IncidenciesTests
         string login = Dades.Unic("tec");
         int inc = Dades.Incidencia(Dades.Usuari(login, "c", 3), Dades.Sistema(Dades.Unic("S")), "Carrer 1");
 
-        Assert.True(_servei.ActEstatInc(inc, "TANCADA"));
+        // A server with a day-first culture stores the same day.
+        var cultura = CultureInfo.CurrentCulture;
+        CultureInfo.CurrentCulture = new CultureInfo("ca-ES");
+        try
+        {
+            Assert.True(_servei.ActEstatInc(inc, "TANCADA"));
+        }
+        finally { CultureInfo.CurrentCulture = cultura; }
 
         Assert.Equal("TANCADA", Dades.Camp(inc, "estat"));
         Assert.Equal(DateTime.Today, Dades.Camp(inc, "data_tancament"));

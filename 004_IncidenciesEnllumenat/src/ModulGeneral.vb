@@ -31,15 +31,15 @@ Module ModulGeneral
     ''' service checks them the same way.
     ''' </summary>
     Public Function XifrarPassword(ByVal sPassword As String) As String
-        Dim salt As Byte() = System.Security.Cryptography.RandomNumberGenerator.GetBytes(16)
-        Return Convert.ToBase64String(salt) & ":" & Convert.ToBase64String(System.Security.Cryptography.Rfc2898DeriveBytes.Pbkdf2(sPassword, salt, 100000, System.Security.Cryptography.HashAlgorithmName.SHA256, 32))
+        Dim salt As Byte() = RandomNumberGenerator.GetBytes(16)
+        Return Convert.ToBase64String(salt) & ":" & Convert.ToBase64String(Rfc2898DeriveBytes.Pbkdf2(sPassword, salt, 100000, HashAlgorithmName.SHA256, 32))
     End Function
 
     Public Function PasswordCorrecte(ByVal sPassword As String, ByVal sDesat As String) As Boolean
         Dim parts As String() = sDesat.Split(":"c)
         If parts.Length <> 2 Then Return False
-        Dim hash As Byte() = System.Security.Cryptography.Rfc2898DeriveBytes.Pbkdf2(sPassword, Convert.FromBase64String(parts(0)), 100000, System.Security.Cryptography.HashAlgorithmName.SHA256, 32)
-        Return System.Security.Cryptography.CryptographicOperations.FixedTimeEquals(hash, Convert.FromBase64String(parts(1)))
+        Dim hash As Byte() = Rfc2898DeriveBytes.Pbkdf2(sPassword, Convert.FromBase64String(parts(0)), 100000, HashAlgorithmName.SHA256, 32)
+        Return CryptographicOperations.FixedTimeEquals(hash, Convert.FromBase64String(parts(1)))
     End Function
 
     ''' <summary>

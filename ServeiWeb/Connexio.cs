@@ -33,7 +33,7 @@ public class Connexio
         Configuration _rootWebConfig;
         _rootWebConfig = WebConfigurationManager.OpenWebConfiguration("/MyWebSiteRoot");
 
-        //We check if connection string exits
+        //We check if connection string exists
         if (_rootWebConfig.ConnectionStrings.ConnectionStrings["IncidenciesEnllumenat.MySettings.GestioIncidentalConnectionString"] != null)
         {
             //Extract the connection string info

@@ -69,9 +69,9 @@ public class Incidencia
         try
         {
             _gestSql.Modificar(_taula, _camps, _filtre,
-                               new SqlParameter("@estat", (object)sNouEst ?? ""),
-                               new SqlParameter("@motiu", (object)sMotiuCancel ?? ""),
-                               new SqlParameter("@usuari", (object)sUsuari ?? ""),
+                               new SqlParameter("@estat", sNouEst ?? ""),
+                               new SqlParameter("@motiu", sMotiuCancel ?? ""),
+                               new SqlParameter("@usuari", sUsuari ?? ""),
                                new SqlParameter("@data", DateTime.Today));
             return true;
         }

@@ -54,7 +54,7 @@ public class Usuari
                   " UsuariPerfil.codPerfil=" + ID_TEC + " and Usuaris.login=@login ";
 
         _dtUsu = _gestSql.ExecutarSql(_select,
-                                      new SqlParameter("@login", (object)sUsuari ?? "")).Tables[0];
+                                      new SqlParameter("@login", sUsuari ?? "")).Tables[0];
         if (_dtUsu.Rows.Count > 0 && ClauCorrecta(sClau ?? "", (string)_dtUsu.Rows[0]["Clau"]))
         {
             System.Data.DataRow dr = _dtUsu.Rows[0];

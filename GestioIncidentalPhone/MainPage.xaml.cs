@@ -98,7 +98,7 @@ namespace GestioIncidentalPhone
                 // catch blocks below show it. On cancellation nothing changes.
                 if (tecnicAct.Error != null)
                     throw tecnicAct.Error;
-                if (!tecnicAct.Cancelled && tecnicAct.Error == null)
+                if (!tecnicAct.Cancelled)
                 {
                     // A CodUsuari of 0 marks a failed check; any other value counts as a valid
                     // technician.

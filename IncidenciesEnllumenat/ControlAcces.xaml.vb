@@ -9,7 +9,7 @@ Public Class ControlAcces
 
     Private Sub btnAccedir_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles btnAccedir.Click
 
-        Dim p_Pricipal As New PantallaPrincipal
+        Dim p_Principal As New PantallaPrincipal
         Dim frm_restablir_Password As New RestablirContrasenya
 
         If DadesCorrectes() Then
@@ -30,7 +30,7 @@ Public Class ControlAcces
                 Else
                     If usuariAct.TePerfil("Oficinista") Or usuariAct.TePerfil("Administrador") Then
                         Me.Close()
-                        p_Pricipal.Show()
+                        p_Principal.Show()
                     Else
                         MessageBox.Show("Usuari o clau incorrecta.", "Accés Incorrecte", MessageBoxButton.OK, MessageBoxImage.Error)
                     End If

@@ -148,7 +148,7 @@ Public Class FitxaIncidencia
     Private Sub CarregarComboTecnic()
         Dim usuari As New Usuaris
         ' Technicians are the users with profile 3.
-        _filtreTecnic = "up.codPerfil=" & 3
+        _filtreTecnic = "up.codPerfil=" & ID_TEC
         cboTecnic.ItemsSource = usuari.ObtenirUsuariCbo(_filtreTecnic).DefaultView
         cboTecnic.DisplayMemberPath = "login"
         cboTecnic.SelectedValuePath = "codUsuari"

@@ -136,11 +136,7 @@ Partial Public Class FitxaSistema
         cboTipus.SelectedValuePath = "codTipus"
     End Sub
     Private Sub btnGuardar_Click(sender As Object, e As RoutedEventArgs) Handles btnGuardar.Click
-        Dim dades_correctes As Boolean
-
-        dades_correctes = ComprovarDades()
-
-        If dades_correctes Then
+        If ComprovarDades() Then
 
             With _sistema
                 .codSistema = _codSistema
@@ -200,21 +196,15 @@ Partial Public Class FitxaSistema
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function CanviSistemaOK() As Boolean
-        Dim retorn As Boolean = False
-
         'Variables per a comprovar la possibilitat de modificació del sistema
         Dim incidencia As Incidencies = New Incidencies
-        Dim ise_incidencia_associada As Boolean
 
-        ise_incidencia_associada = incidencia.AssociadaIncidencia("codSistema", _codSistema)
-
-        If ise_incidencia_associada Then
+        If incidencia.AssociadaIncidencia("codSistema", _codSistema) Then
             ' Throws rather than returning False, so ComprovarDades shows this text as the reason.
             Throw New Exception("No es pot modificar el sistema perquè està associat a alguna incidència oberta.")
         End If
-        retorn = True
 
-        Return retorn
+        Return True
     End Function
     Private Sub Comprovar(ByRef oControl As TextBox, sNomDada As String)
         If oControl.Text = "" Then

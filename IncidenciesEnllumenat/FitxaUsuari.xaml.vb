@@ -165,14 +165,12 @@ Public Class FitxaUsuari
     ''' Checked handlers, where nothing would catch an exception.
     ''' </summary>
     Private Function CanviPerfilOK() As Boolean
-        Dim func = False
         Dim incidencia As New Incidencies
         If _usuari.TePerfil("Tecnic") And incidencia.AssociadaIncidencia("codTecnic", _codUsuari) Then
             MessageBox.Show("No es pot modificar el perfil de l'usuari perquè té associada alguna incidència", "Usuari", MessageBoxButton.OK, MessageBoxImage.Information)
-            Return func
+            Return False
         End If
-        func = True
-        Return func
+        Return True
     End Function
 
     Private Sub Comprovar(ByRef oControl As TextBox, ByVal sNomDada As String)

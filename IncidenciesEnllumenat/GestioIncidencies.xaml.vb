@@ -1,6 +1,5 @@
 Imports System.Windows
 Imports System.Windows.Controls
-Imports IncidenciesEnllumenat.ComDades
 
 ''' <summary>
 ''' Lògica d'interacció per a GestioIncidencies.xaml
@@ -128,11 +127,11 @@ Partial Public Class GestioIncidencies
     ''' <summary>
     ''' Each ticked status is joined with "or", so any of them matches.
     ''' </summary>
-    Private Sub AfegirEstatFiltre(ByVal sPerfil As String)
+    Private Sub AfegirEstatFiltre(ByVal sEstat As String)
         If _filtreEstat = "" Then
-            _filtreEstat = "i.estat='" & sPerfil & "'"
+            _filtreEstat = "i.estat='" & sEstat & "'"
         Else
-            _filtreEstat = _filtreEstat & " or i.estat='" & sPerfil & "'"
+            _filtreEstat = _filtreEstat & " or i.estat='" & sEstat & "'"
         End If
     End Sub
 
@@ -140,8 +139,8 @@ Partial Public Class GestioIncidencies
         Dim oUsuari = New Usuaris()
 
         ' Profile 2 fills the clerk combo and profile 3 the technician combo.
-        _filtreGestor = "up.codPerfil=" & 2 & " "
-        _filtreTecnic = "up.codPerfil=" & 3 & " "
+        _filtreGestor = "up.codPerfil=" & ID_OFI & " "
+        _filtreTecnic = "up.codPerfil=" & ID_TEC & " "
 
         cboOficinista.ItemsSource = oUsuari.ObtenirUsuariCbo(_filtreGestor).DefaultView
         cboOficinista.DisplayMemberPath = "login"
@@ -200,7 +199,6 @@ Partial Public Class GestioIncidencies
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles btnCancel.Click
-        Dim oinci As New Incidencies
         If _codIncSelect <> 0 Then
             ' Column 6 holds the status. Only PENDENT can be cancelled, TANCADA is refused, and
             ' any other value is reported as already cancelled.

@@ -10,7 +10,7 @@ Partial Public Class MantenimentSistemesEnllumenat
     Private _dtSistema As DataTable
     Private _filtre, _filtreTipus As String
     Private _codSistSelect As Int32
-    Private _sistemes As String
+    Private _nomSistSelect As String
     Private _dadesfila, _dadescomboSistema, _dadescomboTipus As DataRowView
 
 
@@ -139,10 +139,10 @@ Partial Public Class MantenimentSistemesEnllumenat
             ' Column 0 holds the system code and column 1 its name. A code of 0 means nothing is
             ' selected, and both modify and delete refuse it.
             _codSistSelect = CInt(_dadesfila.Item(0))
-            _sistemes = _dadesfila.Item(1)
+            _nomSistSelect = _dadesfila.Item(1)
         Else
             _codSistSelect = 0
-            _sistemes = ""
+            _nomSistSelect = ""
         End If
     End Sub
 #End Region
@@ -183,7 +183,7 @@ Partial Public Class MantenimentSistemesEnllumenat
                 ' Deletion goes ahead only when the system is linked to no open incident.
                 ' Otherwise the user gets a warning.
                 If inci.AssociadaIncidencia("codSistema", _codSistSelect) = False Then
-                    Dim resultat As Integer = MessageBox.Show("¿Està segur que desitja eliminar el Sistema " & _sistemes & "?", "Baixa Sistema", MessageBoxButton.YesNo, MessageBoxImage.Question)
+                    Dim resultat As Integer = MessageBox.Show("¿Està segur que desitja eliminar el Sistema " & _nomSistSelect & "?", "Baixa Sistema", MessageBoxButton.YesNo, MessageBoxImage.Question)
                     If resultat = MessageBoxResult.Yes Then
                         Try
                             _sistema.Esborrar(_codSistSelect)

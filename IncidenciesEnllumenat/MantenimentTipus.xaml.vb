@@ -7,7 +7,7 @@ Public Class MantenimentTipus
     Private ReadOnly _tipus As TipusSistema
     Private _dtTipus As DataTable
     Private _filtre As String
-    Private _codTipuSelect As Integer
+    Private _codTipusSelect As Integer
     Private _tipusdesistema As String
     Private _dadesfila As DataRowView
     Private _dadescombo As DataRowView
@@ -46,10 +46,8 @@ Public Class MantenimentTipus
     End Sub
 
     Private Sub CarregarGrid()
-        'acta 073-repte 2.2 inici
         _dtTipus = _tipus.ObtenirTipus(_filtre)
         ModulGeneral.CanviarDataBaixa(_dtTipus, 4,5)
-        'acta 073-repte2.2 final
 
         grdTipus.ItemsSource = _dtTipus.DefaultView
 
@@ -120,10 +118,10 @@ Public Class MantenimentTipus
         If (Not IsNothing(_dadesfila)) Then
             ' Column 0 is the code and column 1 the name, so both depend on the column order
             ' ObtenirTipus returns.
-            _codTipuSelect = _dadesfila(0)
+            _codTipusSelect = _dadesfila(0)
             _tipusdesistema = _dadesfila(1)
         Else
-            _codTipuSelect = 0
+            _codTipusSelect = 0
             _tipusdesistema = ""
 
         End If
@@ -132,9 +130,9 @@ Public Class MantenimentTipus
     Private Sub btnAfegir_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnAfegir.Click
         Dim fitxaafegirtipus = New FitxaTipus
         ' 0 is the value the screen uses for no selected type.
-        _codTipuSelect = 0
+        _codTipusSelect = 0
         fitxaafegirtipus.Owner = Me
-        fitxaafegirtipus.Carregar(_codTipuSelect)
+        fitxaafegirtipus.Carregar(_codTipusSelect)
 
         ' The grid is reloaded only if a search has already filled it.
         If grdTipus.Items.Count > 0 Then
@@ -143,10 +141,10 @@ Public Class MantenimentTipus
     End Sub
 
     Private Sub btnModificar_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnModificar.Click
-        If (_codTipuSelect <> 0) Then
+        If (_codTipusSelect <> 0) Then
             Dim fitxaModificar = New FitxaTipus
             fitxaModificar.Owner = Me
-            fitxaModificar.Carregar(_codTipuSelect)
+            fitxaModificar.Carregar(_codTipusSelect)
 
             CarregarGrid()
         Else
@@ -156,16 +154,15 @@ Public Class MantenimentTipus
 
     Private Sub btnEsborrar_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnEsborrar.Click
         Dim result As Integer
-        Dim sistems = New SistemesEnllumenat
-        If (_codTipuSelect <> 0) Then
+        If (_codTipusSelect <> 0) Then
             ' A non-empty column 4 means the type already has a deregistration date, so it is only
             ' deregistered when that cell is empty. _dadesfila is always set whenever
-            ' _codTipuSelect is non-zero.
+            ' _codTipusSelect is non-zero.
             If (_dadesfila.Item(4).ToString() = "") Then
                 result = MessageBox.Show("¿Està segur que desitja eliminar el Tipus de sistema " & _tipusdesistema & "?", "Baixa Tipus Sistema", MessageBoxButton.YesNo, MessageBoxImage.Question)
-                If result = vbYes Then
+                If result = MessageBoxResult.Yes Then
                     Try
-                        _tipus.Esborrar(_codTipuSelect)
+                        _tipus.Esborrar(_codTipusSelect)
                         CarregarGrid()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, "Error a l'esborrar", MessageBoxButton.OK, MessageBoxImage.Error)

@@ -19,7 +19,7 @@ Module ModulGeneral
     Public Sub NomesNumeros(ByRef sender As System.Object, ByRef e As System.Windows.Input.KeyEventArgs)
 
         'numeros de 0 a 9 del teclat
-        If (e.Key >= 34 And e.Key <= 43) Or (e.Key >= 74 And e.Key <= 83) Then
+        If (e.Key >= Input.Key.D0 And e.Key <= Input.Key.D9) Or (e.Key >= Input.Key.NumPad0 And e.Key <= Input.Key.NumPad9) Then
             e.Handled = False
         Else
             e.Handled = True

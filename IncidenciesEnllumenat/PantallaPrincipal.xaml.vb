@@ -11,12 +11,12 @@ Public Class PantallaPrincipal
     Private mantTipus As New MantenimentTipus
     Private mantSistemes As New MantenimentSistemesEnllumenat
     Private gestioIncidencies As New GestioIncidencies
-    Private informes As New PantallaInformes
+    Private informesEstat As New PantallaInformes
     ''' <summary>
     ''' Each report has its own window so the three reports can stay open side by side.
     ''' </summary>
-    Private informes2 As New PantallaInformes
-    Private informes3 As New PantallaInformes
+    Private informesSistema As New PantallaInformes
+    Private informesTecnic As New PantallaInformes
     Private aproposit As New APropositDe
 
     Private Sub PantallaPrincipal_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
@@ -103,38 +103,38 @@ Public Class PantallaPrincipal
     End Sub
 
     Private Sub PantallaInformesEstat(sender As Object, e As System.EventArgs) Handles mnuInfEstat.Click
-        If informes.IsLoaded = False Then
-            informes = New PantallaInformes
+        If informesEstat.IsLoaded = False Then
+            informesEstat = New PantallaInformes
         End If
         ' This is set before Show so a newly created window opens on this report.
-        informes.NomInforme = "IncidenciesPerEstat.rdlc"
-        informes.Owner = Me
-        informes.Show()
-        informes.Focus()
-        informes.WindowState = Windows.WindowState.Normal
+        informesEstat.NomInforme = "IncidenciesPerEstat.rdlc"
+        informesEstat.Owner = Me
+        informesEstat.Show()
+        informesEstat.Focus()
+        informesEstat.WindowState = Windows.WindowState.Normal
     End Sub
 
     Private Sub PantallaInformesSistema(sender As Object, e As System.EventArgs) Handles mnuInfSistema.Click
-        If informes2.IsLoaded = False Then
-            informes2 = New PantallaInformes
+        If informesSistema.IsLoaded = False Then
+            informesSistema = New PantallaInformes
         End If
-        informes2.NomInforme = "IncidenciesPerSistema.rdlc"
-        informes2.Owner = Me
-        informes2.Show()
-        informes2.Focus()
-        informes2.WindowState = Windows.WindowState.Normal
+        informesSistema.NomInforme = "IncidenciesPerSistema.rdlc"
+        informesSistema.Owner = Me
+        informesSistema.Show()
+        informesSistema.Focus()
+        informesSistema.WindowState = Windows.WindowState.Normal
     End Sub
 
 
     Private Sub PantallaInformesTecnic(sender As Object, e As System.EventArgs) Handles mnuInfTecnic.Click
-        If informes3.IsLoaded = False Then
-            informes3 = New PantallaInformes
+        If informesTecnic.IsLoaded = False Then
+            informesTecnic = New PantallaInformes
         End If
-        informes3.NomInforme = "IncidenciesPerTecnic.rdlc"
-        informes3.Owner = Me
-        informes3.Show()
-        informes3.Focus()
-        informes3.WindowState = Windows.WindowState.Normal
+        informesTecnic.NomInforme = "IncidenciesPerTecnic.rdlc"
+        informesTecnic.Owner = Me
+        informesTecnic.Show()
+        informesTecnic.Focus()
+        informesTecnic.WindowState = Windows.WindowState.Normal
     End Sub
 
 

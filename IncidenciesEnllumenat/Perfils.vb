@@ -37,11 +37,11 @@ Public Class Perfils
 
         Select Case sPerfil
             Case "Administrador"
-                Return 1
+                Return ID_ADM
             Case "Oficinista"
-                Return 2
+                Return ID_OFI
             Case "Tecnic"
-                Return 3
+                Return ID_TEC
         End Select
 
     End Function

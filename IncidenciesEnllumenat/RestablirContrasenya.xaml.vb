@@ -10,7 +10,6 @@ Public Class RestablirContrasenya
     End Sub
 
     Private Sub btnAccedir_Click(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles btnAccedir.Click
-        Dim f As New RestablirContrasenya
         If DadesCorrectes() Then
             Try
                 CanviarContrasenya()

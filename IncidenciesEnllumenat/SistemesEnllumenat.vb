@@ -144,12 +144,12 @@ Public Class SistemesEnllumenat
         _taula = "SistemesEnllumenat"
         If _codSistema = 0 Then
             _camps = "sistema,codTipus,data_alta,data_baixa,usuari_baixa,usuari_alta "
-            _valors = "'" & Replace(_sistema, "'", "''") & "','" & CStr(_codTipus) & "','" & Format(_data_alta, "yyyyMMdd") & "',Null,Null," & _usuari_alta
+            _valors = "'" & Replace(_sistema, "'", "''") & "','" & _codTipus & "','" & Format(_data_alta, "yyyyMMdd") & "',Null,Null," & _usuari_alta
             _codSistema = _gestSql.AfegirId(_taula, _camps, _valors)
         Else
             _filtre = "codSistema=" & _codSistema
-            _campsValors = "sistema='" & Replace(_sistema, "'", "''") & "', codTipus='" & CStr(_codTipus) & "', " _
-                           & "data_baixa=" & IIf(CDate(_data_baixa) = #12:00:00 AM#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
+            _campsValors = "sistema='" & Replace(_sistema, "'", "''") & "', codTipus='" & _codTipus & "', " _
+                           & "data_baixa=" & IIf(_data_baixa = #12:00:00 AM#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
             _gestSql.Modificar(_taula, _campsValors, _filtre)
         End If
     End Sub

@@ -134,7 +134,7 @@ Public Class TipusSistema
         Else
             _filtre = "codTipus=" & _codTipus
             _campsValors = "tipus='" & Replace(_tipus, "'", "''") & "', detall='" & Replace(_detall, "'", "''") & "', " _
-                           & "data_baixa=" & IIf(CDate(_data_baixa) = #12:00:00 AM#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
+                           & "data_baixa=" & IIf(_data_baixa = #12:00:00 AM#, "Null", "'" & Format(_data_baixa, "yyyyMMdd") & "'") & " ,usuari_baixa='" & Replace(_usuari_baixa, "'", "''") & "' "
             _gestSql.Modificar(_taula, _campsValors, _filtre)
         End If
     End Sub

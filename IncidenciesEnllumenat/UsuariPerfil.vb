@@ -1,7 +1,7 @@
 Public Class UsuariPerfil : Inherits CollectionBase
     Private ReadOnly _gestSql As New GestorSql
     Private _taula, _camps, _valors As String
-    Private _filtre As Object
+    Private _filtre As String
 
     Default Public Overloads ReadOnly Property Item(ByVal index As Integer) As Perfils
         Get
